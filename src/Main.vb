@@ -116,8 +116,8 @@ Public Class Main
         If RBmb.Checked Then NUDsize.Maximum = Math.Ceiling(total / 1024 / 1024) : NUDcount.Maximum = NUDsize.Maximum
     End Sub
     Private Sub NUDcount_ValueChanged(sender As Object, e As EventArgs) Handles NUDcount.ValueChanged
-        ' This mirrors NUDsize_ValueChanged. The part size is rounded up so that count parts
-        ' always cover the whole file.
+        ' This mirrors NUDsize_ValueChanged. The part size is rounded up, so the split may need
+        ' fewer parts of that size than the count typed to cover the whole file.
         If NUDcount.Enabled Then
             If RBbyte.Checked Then
                 NUDsize.Value = Math.Ceiling(total / NUDcount.Value)
@@ -162,7 +162,6 @@ Public Class Main
         Dim dir As String = TBdirsplit.Text
         Dim filename As String = Path.GetFileNameWithoutExtension(TBfile.Text)
         Dim extension As String = Path.GetExtension(TBfile.Text)
-        Dim count As Integer = Convert.ToInt32(NUDcount.Value)
         Dim readbyte As Integer
         If RBbyte.Checked Then
             readbyte = Convert.ToInt32(NUDsize.Value)
@@ -171,6 +170,8 @@ Public Class Main
         Else
             readbyte = Convert.ToInt32(NUDsize.Value * 1024 * 1024)
         End If
+        ' As many parts of that size as cover the file, so no part lies past its end.
+        Dim count As Integer = Math.Ceiling(total / readbyte)
         PB.Value = 0
         ' PB.Maximum is 1000, so each part advances the bar by an equal share. Three parts give a
         ' step of 333 and the bar ends at 999. More than 1000 parts give a step of 0.

@@ -19,7 +19,7 @@ Module Ui
                                    If answer Is Nothing Then
                                        closed += 1 : o.Close()
                                    Else
-                                       Dim box As ComboBox = o.Controls.OfType(Of ComboBox).FirstOrDefault()
+                                       Dim box As ComboBox = o.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If box IsNot Nothing Then box.Text = answer
                                        CType(o.AcceptButton, Button).PerformClick()
                                    End If
