@@ -370,9 +370,12 @@ Public Class Main
                     LV.Items(x - 1) = LV.SelectedItems(0).Clone()
                     LV.Items(x) = s
                 Else
-                    Dim s As String = LV.Items(x - 1).SubItems(1).Text
-                    LV.Items(x - 1).SubItems(1).Text = LV.SelectedItems(0).SubItems(1).Text
-                    LV.Items(x).SubItems(1).Text = s
+                    ' The file and its size move; the running numbers stay in place.
+                    For c = 1 To 2
+                        Dim s As String = LV.Items(x - 1).SubItems(c).Text
+                        LV.Items(x - 1).SubItems(c).Text = LV.SelectedItems(0).SubItems(c).Text
+                        LV.Items(x).SubItems(c).Text = s
+                    Next
                     LV.Items(x).Selected = False
                 End If
                 LV.Items(x - 1).Selected = True
@@ -388,9 +391,11 @@ Public Class Main
                     LV.Items(x + 1) = LV.Items(x).Clone()
                     LV.Items(x) = s
                 Else
-                    Dim s As String = LV.Items(x + 1).SubItems(1).Text
-                    LV.Items(x + 1).SubItems(1).Text = LV.Items(x).SubItems(1).Text
-                    LV.Items(x).SubItems(1).Text = s
+                    For c = 1 To 2
+                        Dim s As String = LV.Items(x + 1).SubItems(c).Text
+                        LV.Items(x + 1).SubItems(c).Text = LV.Items(x).SubItems(c).Text
+                        LV.Items(x).SubItems(c).Text = s
+                    Next
                     LV.Items(x).Selected = False
                 End If
                 LV.Items(x + 1).Selected = True
