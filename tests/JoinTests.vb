@@ -104,6 +104,5 @@ Public Class JoinTests
         Assert.Equal(stopped, New FileInfo(target).Length)
         Assert.True(stopped < 64L * (8 << 20))
         f.Close()
-        Directory.Delete(dir, True)
     End Sub
 End Class

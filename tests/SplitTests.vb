@@ -117,6 +117,5 @@ Public Class SplitTests
         Assert.Equal(stopped, Directory.GetFiles(dir, "a.RT*").Length)
         Assert.False(File.Exists(Path.Combine(dir, "a.RT2048.bin")))
         f.Close()
-        Directory.Delete(dir, True)
     End Sub
 End Class
