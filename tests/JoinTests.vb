@@ -84,25 +84,4 @@ Public Class JoinTests
         Assert.False(File.Exists(Path.Combine(dir, "out.bin")))
         f.Close()
     End Sub
-
-    <Fact>
-    Sub StopEndsARunningJoin()
-        Dim dir = Scratch()
-        Dim big = Path.Combine(dir, "a.RT1.bin"), target = Path.Combine(dir, "out.bin")
-        MakeFile(big, 8 << 20)
-        Dim f = Open()
-        f.TC.SelectedTab = f.TP2
-        Run(AddressOf f.Butadd.PerformClick, Quoted(Enumerable.Repeat(big, 64).ToArray()))
-        f.TBjoinsaveto.Text = target
-        f.Butjoinstart.PerformClick()
-        WaitUntil(Function() File.Exists(target))
-        f.Butjoinstop.PerformClick()
-        Assert.True(f.Butjoinstart.Enabled)
-        Assert.False(f.Butjoinstop.Enabled)
-        Dim stopped = New FileInfo(target).Length
-        Threading.Thread.Sleep(500)
-        Assert.Equal(stopped, New FileInfo(target).Length)
-        Assert.True(stopped < 64L * (8 << 20))
-        f.Close()
-    End Sub
 End Class

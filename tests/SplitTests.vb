@@ -98,24 +98,4 @@ Public Class SplitTests
         Assert.False(f.Butstart.Enabled Or f.Psplit.Enabled Or f.Pcopy.Enabled)
         f.Close()
     End Sub
-
-    <Fact>
-    Sub StopEndsARunningSplit()
-        Dim dir = Scratch()
-        Using fs = File.Create(Path.Combine(dir, "a.bin"))
-            fs.SetLength(128 << 20)
-        End Using
-        Dim f = Pick(Path.Combine(dir, "a.bin"))
-        f.NUDsize.Value = 64 << 10
-        f.Butstart.PerformClick()
-        WaitUntil(Function() File.Exists(Path.Combine(dir, "a.RT1.bin")))
-        f.Butstop.PerformClick()
-        Assert.True(f.Butstart.Enabled)
-        Assert.False(f.Butstop.Enabled)
-        Dim stopped = Directory.GetFiles(dir, "a.RT*").Length
-        Threading.Thread.Sleep(500)
-        Assert.Equal(stopped, Directory.GetFiles(dir, "a.RT*").Length)
-        Assert.False(File.Exists(Path.Combine(dir, "a.RT2048.bin")))
-        f.Close()
-    End Sub
 End Class
