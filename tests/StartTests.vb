@@ -3,8 +3,7 @@ Imports Microsoft.Win32
 Public Class StartTests
     <Fact>
     Sub MainFormStartsWithIconAndBothTabs()
-        Dim f As New Main()
-        Assert.Equal(0, Run(AddressOf f.Show))
+        Dim f = Open()
         Assert.NotNull(f.Icon)
         Assert.Equal({"Chia nhỏ tập tin", "Ghép nhiều tập tin lại"}, f.TC.TabPages.Cast(Of TabPage).Select(Function(p) p.Text))
         f.Close()
