@@ -4,7 +4,7 @@ Imports System.Threading
 Imports Microsoft.Win32
 
 Public Class Main
-    Dim total As Integer
+    Dim total As Long
     Dim s1 As String = "{0} Bytes = {1} KB = {2} MB"
     Dim s2 As String = "Bytes = {0} KB = {1} MB"
     Dim threadsplit As Thread = Nothing
@@ -132,19 +132,19 @@ Public Class Main
     ''' Integer division truncates, so 1500 bytes shows as 1 KB and 0 MB.
     ''' </summary>
     Sub detectlbsize()
-        Dim sizebyte As Integer
-        Dim sizekb As Integer
-        Dim sizemb As Integer
+        Dim sizebyte As Long
+        Dim sizekb As Long
+        Dim sizemb As Long
         If RBbyte.Checked Then
-            sizebyte = Convert.ToInt32(NUDsize.Value)
+            sizebyte = Convert.ToInt64(NUDsize.Value)
             sizekb = sizebyte \ 1024
             sizemb = sizekb \ 1024
         ElseIf RBkb.Checked Then
-            sizekb = Convert.ToInt32(NUDsize.Value)
+            sizekb = Convert.ToInt64(NUDsize.Value)
             sizebyte = sizekb * 1024
             sizemb = sizekb \ 1024
         Else
-            sizemb = Convert.ToInt32(NUDsize.Value)
+            sizemb = Convert.ToInt64(NUDsize.Value)
             sizekb = sizemb * 1024
             sizebyte = sizekb * 1024
         End If
@@ -162,7 +162,7 @@ Public Class Main
         Dim dir As String = TBdirsplit.Text
         Dim filename As String = Path.GetFileNameWithoutExtension(TBfile.Text)
         Dim extension As String = Path.GetExtension(TBfile.Text)
-        Dim readbyte As Integer
+        Dim readbyte As Long
         If RBbyte.Checked Then
             readbyte = Convert.ToInt32(NUDsize.Value)
         ElseIf RBkb.Checked Then

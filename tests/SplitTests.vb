@@ -37,6 +37,16 @@ Public Class SplitTests
         Dim joined = Enumerable.Range(1, 3).SelectMany(Function(i) File.ReadAllBytes(Path.Combine(target, "a.RT" & i & ".bin")))
         Assert.Equal(data, joined.ToArray())
         Assert.False(File.Exists(Path.Combine(target, "MergeFiles.bat")))
+
+        ' A file over 2 GB (sparse, so it takes no room) is taken with its full size.
+        Dim big = Path.Combine(dir, "big.bin")
+        Using s = File.Create(big) : s.SetLength(3L << 30) : End Using
+        Run(AddressOf f.Butslfile.PerformClick, big)
+        Assert.Equal("3221225472", f.TBsize.Text)
+        f.RBcount.Checked = True
+        f.NUDcount.Value = 1
+        Assert.Equal("3221225472 Bytes = 3145728 KB = 3072 MB", f.Lbsize.Text)
+        File.Delete(big)
         f.Close()
     End Sub
 
