@@ -306,9 +306,9 @@ Public Class Main
             For Each item In OFD.FileNames
                 Dim indexfile As String
                 If RBjoin1.Checked Then
-                    ' Takes the first "RT" followed by digits in the file name, then drops the
+                    ' Takes the last "RT" followed by digits in the file name, then drops the
                     ' "RT" so that only the part number is left for sorting.
-                    indexfile = Regex.Match(Path.GetFileName(item), "(RT[0-9]+)").Value
+                    indexfile = Regex.Match(Path.GetFileName(item), "(RT[0-9]+)", RegexOptions.RightToLeft).Value
                     indexfile = indexfile.Substring(2)
                 Else
                     ' Any file gets a running number in the order chosen, starting from 0 on each

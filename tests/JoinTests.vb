@@ -14,16 +14,16 @@ Public Class JoinTests
         WaitUntil(Function() f.Butjoinstart.Enabled)
     End Sub
 
-    <Fact>
-    Sub ProgramPartsAreListedInPartOrderAndJoinBack()
+    <Theory, InlineData("a"), InlineData("REPORT2024")>
+    Sub ProgramPartsAreListedInPartOrderAndJoinBack(name As String)
         Dim dir = Scratch()
         Dim order = {3, 1, 2}
-        Dim parts = order.Select(Function(n) Path.Combine(dir, "a.RT" & n & ".bin")).ToArray()
+        Dim parts = order.Select(Function(n) Path.Combine(dir, name & ".RT" & n & ".bin")).ToArray()
         Dim data = order.Select(Function(n, i) MakeFile(parts(i), 100 * n, n)).ToArray()
         Dim f = Open()
         f.TC.SelectedTab = f.TP2
         Run(AddressOf f.Butadd.PerformClick, Quoted(parts))
-        Assert.Equal({"1|a.RT1.bin|100", "2|a.RT2.bin|200", "3|a.RT3.bin|300"}, Rows(f))
+        Assert.Equal({1, 2, 3}.Select(Function(n) n & "|" & name & ".RT" & n & ".bin|" & 100 * n), Rows(f))
         Join(f, Path.Combine(dir, "a.bin"))
         Assert.Equal(data(1).Concat(data(2)).Concat(data(0)), File.ReadAllBytes(Path.Combine(dir, "a.bin")))
         f.Close()
