@@ -80,12 +80,13 @@ Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Bounds are in bytes here. The unit radio buttons rescale the maxima whenever KB or MB is
-    ''' chosen.
+    ''' Bounds are set in bytes, then rescaled to the unit already chosen. The unit radio buttons
+    ''' rescale the maxima whenever KB or MB is chosen.
     ''' </summary>
     Sub detect1()
         NUDsize.Maximum = total : NUDcount.Maximum = total
         NUDsize.Minimum = 1 : NUDcount.Minimum = 1
+        RBkb_CheckedChanged(Nothing, Nothing) : RBmb_CheckedChanged(Nothing, Nothing)
     End Sub
     Private Sub NUDsize_ValueChanged(sender As Object, e As EventArgs) Handles NUDsize.ValueChanged
         ' Only the control the user is driving pushes a value to the other one. The other handler
