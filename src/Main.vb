@@ -157,7 +157,7 @@ Public Class Main
             fstream = File.OpenRead(TBfile.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Butstart.Enabled = True : Butstop.Enabled = False
+            BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
             threadsplit.Abort()
         End Try
         Dim dir As String = TBdirsplit.Text
@@ -173,10 +173,10 @@ Public Class Main
         End If
         ' As many parts of that size as cover the file, so no part lies past its end.
         Dim count As Integer = Math.Ceiling(total / readbyte)
-        PB.Value = 0
+        BeginInvoke(Sub() PB.Value = 0)
         ' PB.Maximum is 1000, so each part advances the bar by an equal share. Three parts give a
         ' step of 333 and the bar ends at 999. More than 1000 parts give a step of 0.
-        PB.Step = 1000 \ count
+        BeginInvoke(Sub() PB.Step = 1000 \ count)
         Dim buf(readbyte - 1) As Byte
         For i = 1 To count - 1
             fstream.Read(buf, 0, readbyte)
@@ -184,7 +184,7 @@ Public Class Main
             ' rely on this pattern.
             Dim savefile As String = dir & "\" & filename & ".RT" & i & extension
             File.WriteAllBytes(savefile, buf)
-            PB.PerformStep()
+            BeginInvoke(Sub() PB.PerformStep())
         Next
         ' The last part takes whatever the earlier full parts leave over. For example, total 2500
         ' with 1000-byte parts gives count 3, so the last part is 2500 - 2 * 1000 = 500 bytes.
@@ -193,7 +193,7 @@ Public Class Main
         fstream.Read(buf2, 0, totallastread)
         Dim savefile2 As String = dir & "\" & filename & ".RT" & count & extension
         File.WriteAllBytes(savefile2, buf2)
-        PB.PerformStep()
+        BeginInvoke(Sub() PB.PerformStep())
         fstream.Close()
         If CBbat.Checked Then
             Dim merge As String = "COPY /B/Y "
@@ -206,7 +206,7 @@ Public Class Main
             merge = merge.Remove(merge.Length - 1) & " " & """" & filename & extension & """"
             File.WriteAllText(dir & "\" & "MergeFiles.bat", merge)
         End If
-        Butstart.Enabled = True : Butstop.Enabled = False
+        BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
     End Sub
 
     Sub detect3()
@@ -262,7 +262,7 @@ Public Class Main
             fstream = File.OpenRead(TBfile.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            Butstart.Enabled = True : Butstop.Enabled = False
+            BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
             threadcopy.Abort()
         End Try
         Dim readbyte As Integer = Convert.ToInt32(NUDcopysize.Value)
@@ -272,7 +272,7 @@ Public Class Main
         fstream.Read(buf, 0, readbyte)
         File.WriteAllBytes(TBcopyto.Text, buf)
         fstream.Close()
-        Butstart.Enabled = True : Butstop.Enabled = False
+        BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
     End Sub
 
     Private Sub Butstart_Click(sender As Object, e As EventArgs) Handles Butstart.Click
@@ -418,20 +418,20 @@ Public Class Main
         Dim filesaveto As String = TBjoinsaveto.Text
         Dim fs As FileStream
         Try
-            PB.Value = 0
-            PB.Step = 1000 \ LV.Items.Count
+            BeginInvoke(Sub() PB.Value = 0)
+            BeginInvoke(Sub() PB.Step = 1000 \ LV.Items.Count)
             fs = File.Create(filesaveto)
             Dim buf() As Byte
             For Each s As ListViewItem In LV.Items
                 buf = File.ReadAllBytes(s.SubItems(1).Text)
                 fs.Write(buf, 0, buf.Length)
-                PB.PerformStep()
+                BeginInvoke(Sub() PB.PerformStep())
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
             If fs IsNot Nothing Then fs.Close()
-            Butjoinstart.Enabled = True : Butjoinstop.Enabled = False
+            BeginInvoke(Sub() Butjoinstart.Enabled = True) : BeginInvoke(Sub() Butjoinstop.Enabled = False)
         End Try
     End Sub
     Private Sub Butjoinsl_Click(sender As Object, e As EventArgs) Handles Butjoinsl.Click

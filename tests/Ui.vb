@@ -33,6 +33,8 @@ Module Ui
     End Function
 
     Function Open() As Main
+        ' As under a debugger, a control used from a thread other than its own throws.
+        Control.CheckForIllegalCrossThreadCalls = True
         Dim f As New Main()
         Assert.Equal(0, Run(AddressOf f.Show))
         Return f
