@@ -160,52 +160,58 @@ Public Class Main
             BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
             threadsplit.Abort()
         End Try
-        Dim dir As String = TBdirsplit.Text
-        Dim filename As String = Path.GetFileNameWithoutExtension(TBfile.Text)
-        Dim extension As String = Path.GetExtension(TBfile.Text)
-        Dim readbyte As Long
-        If RBbyte.Checked Then
-            readbyte = Convert.ToInt32(NUDsize.Value)
-        ElseIf RBkb.Checked Then
-            readbyte = Convert.ToInt32(NUDsize.Value * 1024)
-        Else
-            readbyte = Convert.ToInt32(NUDsize.Value * 1024 * 1024)
-        End If
-        ' As many parts of that size as cover the file, so no part lies past its end.
-        Dim count As Integer = Math.Ceiling(total / readbyte)
-        BeginInvoke(Sub() PB.Value = 0)
-        ' PB.Maximum is 1000, so each part advances the bar by an equal share. Three parts give a
-        ' step of 333 and the bar ends at 999. More than 1000 parts give a step of 0.
-        BeginInvoke(Sub() PB.Step = 1000 \ count)
-        Dim buf(readbyte - 1) As Byte
-        For i = 1 To count - 1
-            fstream.Read(buf, 0, readbyte)
-            ' Parts are named base.RT<n>.ext starting at 1. The join tab and the batch script both
-            ' rely on this pattern.
-            Dim savefile As String = dir & "\" & filename & ".RT" & i & extension
-            File.WriteAllBytes(savefile, buf)
-            BeginInvoke(Sub() PB.PerformStep())
-        Next
-        ' The last part takes whatever the earlier full parts leave over. For example, total 2500
-        ' with 1000-byte parts gives count 3, so the last part is 2500 - 2 * 1000 = 500 bytes.
-        Dim totallastread As Integer = total - (count - 1) * readbyte
-        Dim buf2(totallastread - 1) As Byte
-        fstream.Read(buf2, 0, totallastread)
-        Dim savefile2 As String = dir & "\" & filename & ".RT" & count & extension
-        File.WriteAllBytes(savefile2, buf2)
-        BeginInvoke(Sub() PB.PerformStep())
-        fstream.Close()
-        If CBbat.Checked Then
-            Dim merge As String = "COPY /B/Y "
-            For i = 1 To count
-                merge &= ("""" & filename & ".RT" & i & extension & """" & "+")
+        Try
+            Dim dir As String = TBdirsplit.Text
+            Dim filename As String = Path.GetFileNameWithoutExtension(TBfile.Text)
+            Dim extension As String = Path.GetExtension(TBfile.Text)
+            Dim readbyte As Long
+            If RBbyte.Checked Then
+                readbyte = Convert.ToInt32(NUDsize.Value)
+            ElseIf RBkb.Checked Then
+                readbyte = Convert.ToInt32(NUDsize.Value * 1024)
+            Else
+                readbyte = Convert.ToInt32(NUDsize.Value * 1024 * 1024)
+            End If
+            ' As many parts of that size as cover the file, so no part lies past its end.
+            Dim count As Integer = Math.Ceiling(total / readbyte)
+            BeginInvoke(Sub() PB.Value = 0)
+            ' PB.Maximum is 1000, so each part advances the bar by an equal share. Three parts give
+            ' a step of 333 and the bar ends at 999. More than 1000 parts give a step of 0.
+            BeginInvoke(Sub() PB.Step = 1000 \ count)
+            Dim buf(readbyte - 1) As Byte
+            For i = 1 To count - 1
+                fstream.Read(buf, 0, readbyte)
+                ' Parts are named base.RT<n>.ext starting at 1. The join tab and the batch script
+                ' both rely on this pattern.
+                Dim savefile As String = dir & "\" & filename & ".RT" & i & extension
+                File.WriteAllBytes(savefile, buf)
+                BeginInvoke(Sub() PB.PerformStep())
             Next
-            ' This drops the trailing "+" and adds the target name. Two parts of a.zip give: COPY
-            ' /B/Y "a.RT1.zip"+"a.RT2.zip" "a.zip". The names carry no folder, so the script must
-            ' run from the folder holding the parts.
-            merge = merge.Remove(merge.Length - 1) & " " & """" & filename & extension & """"
-            File.WriteAllText(dir & "\" & "MergeFiles.bat", merge)
-        End If
+            ' The last part takes whatever the earlier full parts leave over. For example, total
+            ' 2500 with 1000-byte parts gives count 3, so the last part is 2500 - 2 * 1000 = 500
+            ' bytes.
+            Dim totallastread As Integer = total - (count - 1) * readbyte
+            Dim buf2(totallastread - 1) As Byte
+            fstream.Read(buf2, 0, totallastread)
+            Dim savefile2 As String = dir & "\" & filename & ".RT" & count & extension
+            File.WriteAllBytes(savefile2, buf2)
+            BeginInvoke(Sub() PB.PerformStep())
+            If CBbat.Checked Then
+                Dim merge As String = "COPY /B/Y "
+                For i = 1 To count
+                    merge &= ("""" & filename & ".RT" & i & extension & """" & "+")
+                Next
+                ' This drops the trailing "+" and adds the target name. Two parts of a.zip give:
+                ' COPY /B/Y "a.RT1.zip"+"a.RT2.zip" "a.zip". The names carry no folder, so the
+                ' script must run from the folder holding the parts.
+                merge = merge.Remove(merge.Length - 1) & " " & """" & filename & extension & """"
+                File.WriteAllText(dir & "\" & "MergeFiles.bat", merge)
+            End If
+        Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
+            MessageBox.Show(ex.Message)
+        Finally
+            fstream.Close()
+        End Try
         BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
     End Sub
 
@@ -265,13 +271,18 @@ Public Class Main
             BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
             threadcopy.Abort()
         End Try
-        Dim readbyte As Integer = Convert.ToInt32(NUDcopysize.Value)
-        Dim buf(readbyte - 1) As Byte
-        ' UI positions count from 1, while the stream offset counts from 0.
-        fstream.Position = Convert.ToInt64(NUDcopystart.Value - 1)
-        fstream.Read(buf, 0, readbyte)
-        File.WriteAllBytes(TBcopyto.Text, buf)
-        fstream.Close()
+        Try
+            Dim readbyte As Integer = Convert.ToInt32(NUDcopysize.Value)
+            Dim buf(readbyte - 1) As Byte
+            ' UI positions count from 1, while the stream offset counts from 0.
+            fstream.Position = Convert.ToInt64(NUDcopystart.Value - 1)
+            fstream.Read(buf, 0, readbyte)
+            File.WriteAllBytes(TBcopyto.Text, buf)
+        Catch ex As Exception When Not TypeOf ex Is ThreadAbortException
+            MessageBox.Show(ex.Message)
+        Finally
+            fstream.Close()
+        End Try
         BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
     End Sub
 

@@ -38,6 +38,17 @@ Public Class SplitTests
         Assert.Equal(data, joined.ToArray())
         Assert.False(File.Exists(Path.Combine(target, "MergeFiles.bat")))
 
+        ' A part that can't be written is reported, and no script is written for the parts.
+        Dim blocked = Scratch()
+        Directory.CreateDirectory(Path.Combine(blocked, "a.RT2.bin"))
+        f.FBD.SelectedPath = blocked
+        Run(AddressOf f.Butsldir.PerformClick, "")
+        f.CBbat.Checked = True
+        ' Mono's own message box trips the cross-thread check when the split's thread shows it.
+        Control.CheckForIllegalCrossThreadCalls = False
+        Assert.Equal(1, Run(Sub() Start(f)))
+        Assert.False(File.Exists(Path.Combine(blocked, "MergeFiles.bat")))
+
         ' A file over 2 GB (sparse, so it takes no room) is taken with its full size.
         Dim big = Path.Combine(dir, "big.bin")
         Using s = File.Create(big) : s.SetLength(3L << 30) : End Using

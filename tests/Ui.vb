@@ -17,7 +17,7 @@ Module Ui
                                For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If Not o.Modal Then Continue For
                                    If answer Is Nothing Then
-                                       closed += 1 : o.Close()
+                                       closed += 1 : o.BeginInvoke(New Action(AddressOf o.Close))
                                    Else
                                        Dim box As ComboBox = o.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If box IsNot Nothing Then box.Text = answer
