@@ -60,8 +60,8 @@ Public Class Main
                 Psplit.Enabled = False : Pcopy.Enabled = False : Butstart.Enabled = False
             Else
                 Psplit.Enabled = True : Pcopy.Enabled = True : Butstart.Enabled = True
-                detect1()
-                detect3()
+                detectsplitbounds()
+                detectcopybounds()
             End If
         End If
     End Sub
@@ -83,7 +83,7 @@ Public Class Main
     ''' Bounds are set in bytes, then rescaled to the unit already chosen. The unit radio buttons
     ''' rescale the maxima whenever KB or MB is chosen.
     ''' </summary>
-    Sub detect1()
+    Sub detectsplitbounds()
         NUDsize.Maximum = total : NUDcount.Maximum = total
         NUDsize.Minimum = 1 : NUDcount.Minimum = 1
         RBkb_CheckedChanged(Nothing, Nothing) : RBmb_CheckedChanged(Nothing, Nothing)
@@ -215,7 +215,7 @@ Public Class Main
         BeginInvoke(Sub() Butstart.Enabled = True) : BeginInvoke(Sub() Butstop.Enabled = False)
     End Sub
 
-    Sub detect3()
+    Sub detectcopybounds()
         NUDcopysize.Minimum = 1
         NUDcopyend.Maximum = total
         NUDcopystart.Minimum = 1 : NUDcopystart.Maximum = total
@@ -334,7 +334,7 @@ Public Class Main
             Next
         End If
         If RBjoin1.Checked = True Then
-            sxlv1()
+            sortparts()
         End If
     End Sub
     ''' <summary>
@@ -343,7 +343,7 @@ Public Class Main
     ''' numbers the later item gets the point, so every kq value is distinct and forms a
     ''' permutation. For example, numbers 3, 1, 2 give kq = 2, 0, 1.
     ''' </summary>
-    Sub sxlv1()
+    Sub sortparts()
         Dim n As Integer = LV.Items.Count - 1
         Dim kq(n) As Integer
         Dim b As New List(Of Integer)
@@ -527,7 +527,7 @@ Public Class Main
             MsgBox(ex.ToString)
         End Try
     End Sub
-    Private Sub LVde_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles LV.DragDrop
+    Private Sub LV_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles LV.DragDrop
         Dim pathfolder() As String = e.Data.GetData(DataFormats.FileDrop)
         If RBjoin2.Checked Then
             For Each s In pathfolder
