@@ -5,8 +5,8 @@ Imports Microsoft.Win32
 
 Public Class Main
     Dim total As Long
-    Dim s1 As String = "{0} Bytes = {1} KB = {2} MB"
-    Dim s2 As String = "Bytes = {0} KB = {1} MB"
+    Dim lbsizeformat As String = "{0} Bytes = {1} KB = {2} MB"
+    Dim lbcopysizeformat As String = "Bytes = {0} KB = {1} MB"
     Dim threadsplit As Thread = Nothing
     Dim threadcopy As Thread = Nothing
     Dim threadjoin As Thread = Nothing
@@ -149,7 +149,7 @@ Public Class Main
             sizekb = sizemb * 1024
             sizebyte = sizekb * 1024
         End If
-        Lbsize.Text = s1.Replace("{0}", sizebyte).Replace("{1}", sizekb).Replace("{2}", sizemb)
+        Lbsize.Text = lbsizeformat.Replace("{0}", sizebyte).Replace("{1}", sizekb).Replace("{2}", sizemb)
     End Sub
     Sub startsplit()
         Dim fstream As FileStream
@@ -255,7 +255,7 @@ Public Class Main
         Dim sizemb As Integer
         sizekb = Convert.ToInt64(NUDcopysize.Value) \ 1024
         sizemb = sizekb \ 1024
-        Lbcopysize.Text = s2.Replace("{0}", sizekb).Replace("{1}", sizemb)
+        Lbcopysize.Text = lbcopysizeformat.Replace("{0}", sizekb).Replace("{1}", sizemb)
     End Sub
     Private Sub Butcopyto_Click(sender As Object, e As EventArgs) Handles Butcopyto.Click
         If SFD.ShowDialog() <> Windows.Forms.DialogResult.Cancel Then
@@ -339,32 +339,32 @@ Public Class Main
     End Sub
     ''' <summary>
     ''' Sorts the join list by part number using rank counting. For each pair, the larger number
-    ''' gets one more point, so kq(i) ends as the count of items that sort before item i. On equal
-    ''' numbers the later item gets the point, so every kq value is distinct and forms a
-    ''' permutation. For example, numbers 3, 1, 2 give kq = 2, 0, 1.
+    ''' gets one more point, so rank(i) ends as the count of items that sort before item i. On equal
+    ''' numbers the later item gets the point, so every rank value is distinct and forms a
+    ''' permutation. For example, numbers 3, 1, 2 give rank = 2, 0, 1.
     ''' </summary>
     Sub sortparts()
         Dim n As Integer = LV.Items.Count - 1
-        Dim kq(n) As Integer
+        Dim rank(n) As Integer
         Dim b As New List(Of Integer)
         For i = 0 To n - 1
-            Dim nb As Integer = LV.Items(i).Text
+            Dim number As Integer = LV.Items(i).Text
             For j = i + 1 To n
-                If nb > CInt(LV.Items(j).Text) Then
-                    kq(i) += 1
+                If number > CInt(LV.Items(j).Text) Then
+                    rank(i) += 1
                 Else
-                    kq(j) += 1
+                    rank(j) += 1
                 End If
             Next
         Next
         ' Every item is cloned before anything moves, because the next loop overwrites slots in
         ' place and would otherwise lose items that have not been placed yet.
-        Dim ds As New List(Of ListViewItem)
+        Dim copies As New List(Of ListViewItem)
         For Each s As ListViewItem In LV.Items
-            ds.Add(s.Clone())
+            copies.Add(s.Clone())
         Next
         For i = 0 To n
-            LV.Items(kq(i)) = ds(i).Clone()
+            LV.Items(rank(i)) = copies(i).Clone()
         Next
     End Sub
     Private Sub Butdel_Click(sender As Object, e As EventArgs) Handles Butdel.Click
@@ -528,15 +528,15 @@ Public Class Main
         End Try
     End Sub
     Private Sub LV_DragDrop(sender As Object, e As System.Windows.Forms.DragEventArgs) Handles LV.DragDrop
-        Dim pathfolder() As String = e.Data.GetData(DataFormats.FileDrop)
+        Dim droppedfiles() As String = e.Data.GetData(DataFormats.FileDrop)
         If RBjoin2.Checked Then
-            For Each s In pathfolder
+            For Each s In droppedfiles
                 Dim lvi As ListViewItem = LV.Items.Add(LV.Items.Count + 1)
                 lvi.SubItems.Add(s)
                 lvi.SubItems.Add(My.Computer.FileSystem.GetFileInfo(s).Length)
             Next
         Else
-            For Each s In pathfolder
+            For Each s In droppedfiles
                 Dim filename As String = Path.GetFileName(s)
                 ' Only names with other characters, then "RT" and digits are added in program
                 ' mode. Dropped items are numbered by list position and are not sorted.
