@@ -10,7 +10,6 @@ Public Class Main
     Dim threadsplit As Thread = Nothing
     Dim threadcopy As Thread = Nothing
     Dim threadjoin As Thread = Nothing
-    Public xd As String = vbNewLine
     Private Declare Auto Function SetProcessWorkingSetSize Lib "kernel32.dll" ( _
  ByVal procHandle As IntPtr, ByVal min As Integer, ByVal max As Integer) _
  As Boolean
@@ -346,7 +345,6 @@ Public Class Main
     Sub sortparts()
         Dim n As Integer = LV.Items.Count - 1
         Dim rank(n) As Integer
-        Dim b As New List(Of Integer)
         For i = 0 To n - 1
             Dim number As Integer = LV.Items(i).Text
             For j = i + 1 To n
@@ -466,7 +464,6 @@ Public Class Main
         End Get
     End Property
     Function loadgeneralword() As String()
-        Dim count As Integer
         Dim list As New List(Of String)
         Dim sr As StreamReader = File.OpenText(My.Application.Info.DirectoryPath & "\Language\" & language & ".txt")
         Do
@@ -478,7 +475,6 @@ Public Class Main
             ' The first three characters of each line are dropped. The closing "END" line is added
             ' too, as an empty entry.
             list.Add(line.Substring(3))
-            count += 1
         Loop While line <> "END"
         sr.Close()
         Return list.ToArray
@@ -494,7 +490,7 @@ Public Class Main
         ' lines must match this order exactly.
         Dim list() As Object = {Me.TP1, Lbsplit, RBsplit, RBcopy, RBsize, RBcount, Lbdestdir, CBbat, Lb2, Lb1, Lbcopy, RBcopypos, RBcopysize, Lbcopyto, Me.TP2, RBjoin1, RBjoin2, Me.Butup, Me.Butdown}
         For Each s In list
-            s.text = sr.ReadLine.Replace("{ENTER}", xd)
+            s.text = sr.ReadLine.Replace("{ENTER}", vbNewLine)
         Next
         sr.Close()
         Dim ws() As String = loadgeneralword()
@@ -521,8 +517,7 @@ Public Class Main
     ''' </summary>
     Sub SetProcessWorkingSetSize()
         Try
-            Dim fullProcessName As Process = Process.GetCurrentProcess()
-            SetProcessWorkingSetSize(fullProcessName.Handle, -1, -1)
+            SetProcessWorkingSetSize(Process.GetCurrentProcess().Handle, -1, -1)
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
