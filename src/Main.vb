@@ -176,7 +176,7 @@ Public Class Main
             BeginInvoke(Sub() PB.Value = 0)
             ' PB.Maximum is 1000, so each part advances the bar by an equal share. Three parts give
             ' a step of 333 and the bar ends at 999. More than 1000 parts give a step of 0.
-            BeginInvoke(Sub() PB.Step = 1000 \ count)
+            BeginInvoke(Sub() PB.Step = PB.Maximum \ count)
             Dim buf(readbyte - 1) As Byte
             For i = 1 To count - 1
                 fstream.Read(buf, 0, readbyte)
@@ -428,7 +428,7 @@ Public Class Main
         Dim fs As FileStream
         Try
             BeginInvoke(Sub() PB.Value = 0)
-            BeginInvoke(Sub() PB.Step = 1000 \ LV.Items.Count)
+            BeginInvoke(Sub() PB.Step = PB.Maximum \ LV.Items.Count)
             fs = File.Create(filesaveto)
             Dim buf() As Byte
             For Each s As ListViewItem In LV.Items
