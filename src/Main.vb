@@ -322,8 +322,8 @@ Public Class Main
                     indexfile = Regex.Match(Path.GetFileName(item), "(RT[0-9]+)", RegexOptions.RightToLeft).Value
                     indexfile = indexfile.Substring(2)
                 Else
-                    ' Any file gets a running number in the order chosen, starting from 0 on each
-                    ' click.
+                    ' Any file gets a running number in the order chosen, starting again from 1
+                    ' on each click.
                     number += 1
                     indexfile = number
                 End If
